@@ -1,0 +1,2 @@
+Public Class frmAgent
+End Class

@@ -1,0 +1,2 @@
+Public Class frmBackup
+End Class

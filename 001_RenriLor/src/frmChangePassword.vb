@@ -1,0 +1,2 @@
+Public Class frmChangePassword
+End Class

@@ -1,0 +1,2 @@
+Public Class frmCompanyProfile
+End Class

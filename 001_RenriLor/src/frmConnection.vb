@@ -1,0 +1,2 @@
+Public Class frmConnection
+End Class

@@ -1,0 +1,2 @@
+Public Class frmCustomerDetails
+End Class

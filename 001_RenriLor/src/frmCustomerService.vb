@@ -1,0 +1,2 @@
+Public Class frmCustomerService
+End Class

@@ -1,0 +1,4 @@
+Public Class frmReportViewer
+    Public ds As DataSet
+    Public strReportPath As String = ""
+End Class

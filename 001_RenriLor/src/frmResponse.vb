@@ -1,0 +1,2 @@
+Public Class frmResponse
+End Class

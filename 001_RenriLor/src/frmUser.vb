@@ -1,0 +1,2 @@
+Public Class frmUser
+End Class
