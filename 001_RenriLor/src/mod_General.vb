@@ -76,7 +76,7 @@ Module mod_General
     ''' The query text is sent as is; values built into it must have single quotes doubled, as the
     ''' callers here do.
     ''' </summary>
-    Public Sub SQL_ExecuteNonQuery(ByVal strQuery As String)
+    Public Sub SQL_ExecuteNonQuery(ByVal strQuery As String, ByVal ParamArray params() As SqlParameter)
         Dim cmd As SqlCommand = Nothing
 
         Try
@@ -86,6 +86,7 @@ Module mod_General
             cnn.Close()
             cnn.Open()
             cmd = New SqlCommand(strQuery, cnn)
+            cmd.Parameters.AddRange(params)
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
@@ -97,7 +98,7 @@ Module mod_General
 
     End Sub
 
-    Public Function SQL_ExecuteScalar(ByVal strQuery As String) As Object
+    Public Function SQL_ExecuteScalar(ByVal strQuery As String, ByVal ParamArray params() As SqlParameter) As Object
         Dim cmd As SqlCommand = Nothing
         Dim objReturn As Object = Nothing
 
@@ -106,6 +107,7 @@ Module mod_General
             cnn.Close()
             cnn.Open()
             cmd = New SqlCommand(strQuery, cnn)
+            cmd.Parameters.AddRange(params)
             objReturn = cmd.ExecuteScalar
 
             Return objReturn
@@ -119,7 +121,7 @@ Module mod_General
 
     End Function
 
-    Public Function SQL_GetDataTable(ByVal strQuery As String) As DataTable
+    Public Function SQL_GetDataTable(ByVal strQuery As String, ByVal ParamArray params() As SqlParameter) As DataTable
         Dim dt As New DataTable
         Dim da As SqlDataAdapter = Nothing
 
@@ -128,6 +130,7 @@ Module mod_General
             cnn.Open()
 
             da = New SqlDataAdapter(strQuery, cnn)
+            da.SelectCommand.Parameters.AddRange(params)
             da.Fill(dt)
             Return dt
 
