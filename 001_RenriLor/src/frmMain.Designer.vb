@@ -30,6 +30,7 @@ Partial Class frmMain
         Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripSeparator
         Me.mnuSystemUser = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuCompanyProfile = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuDataMigration = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripSeparator
         Me.mnuChangePassword = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuFeatures = New System.Windows.Forms.ToolStripMenuItem
@@ -61,7 +62,7 @@ Partial Class frmMain
         '
         'mnuSetup
         '
-        Me.mnuSetup.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuAgent, Me.mnuResponse, Me.ToolStripMenuItem2, Me.mnuSystemUser, Me.mnuCompanyProfile, Me.ToolStripMenuItem3, Me.mnuChangePassword})
+        Me.mnuSetup.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuAgent, Me.mnuResponse, Me.ToolStripMenuItem2, Me.mnuSystemUser, Me.mnuCompanyProfile, Me.mnuDataMigration, Me.ToolStripMenuItem3, Me.mnuChangePassword})
         Me.mnuSetup.Name = "mnuSetup"
         Me.mnuSetup.Size = New System.Drawing.Size(49, 20)
         Me.mnuSetup.Text = "Setup"
@@ -94,6 +95,12 @@ Partial Class frmMain
         Me.mnuCompanyProfile.Name = "mnuCompanyProfile"
         Me.mnuCompanyProfile.Size = New System.Drawing.Size(168, 22)
         Me.mnuCompanyProfile.Text = "Company Profile"
+        '
+        'mnuDataMigration
+        '
+        Me.mnuDataMigration.Name = "mnuDataMigration"
+        Me.mnuDataMigration.Size = New System.Drawing.Size(168, 22)
+        Me.mnuDataMigration.Text = "Data Migration"
         '
         'ToolStripMenuItem3
         '
@@ -223,6 +230,7 @@ Partial Class frmMain
     Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuSystemUser As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuCompanyProfile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDataMigration As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFeatures As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuCustomerService As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem

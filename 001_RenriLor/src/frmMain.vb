@@ -71,6 +71,11 @@ Public Class frmMain
         f.ShowDialog()
     End Sub
 
+    Private Sub mnuDataMigration_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDataMigration.Click
+        Dim f As New frmDataMigration
+        f.ShowDialog()
+    End Sub
+
     Private Sub mnuChangePassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChangePassword.Click
         Dim f As New frmChangePassword
         f.ShowDialog()
