@@ -8,13 +8,6 @@
 ' Each --script/--database pair first (re)creates that MariaDB database as --user and runs the
 ' script in it, batch by batch (batches end at lines that are just GO). Then it prints
 ' "listening on port N" and serves until killed.
-Imports System.Diagnostics
-Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Text.RegularExpressions
-Imports System.Threading
-Imports MySqlConnector
 
 Module Program
 

@@ -2,11 +2,6 @@
 ' connection speaks as much TDS 7.4 as Mono's System.Data.SqlClient needs (PRELOGIN without
 ' encryption, LOGIN7, SQL batches, RPC sp_executesql, ATTENTION) and runs every statement on its
 ' own MariaDB connection.
-Imports System.IO
-Imports System.Net.Sockets
-Imports System.Numerics
-Imports System.Text
-Imports MySqlConnector
 
 ''' <summary>Little-endian token writer for one response message.</summary>
 Friend Class TdsWriter

@@ -1,7 +1,5 @@
 ' Stand-in for SQL Server, used only on this machine: the T-SQL forms that the programs and their
 ' database scripts use, rewritten into MariaDB's dialect before a statement is run.
-Imports System.Text.RegularExpressions
-Imports MySqlConnector
 
 Module Translate
 
