@@ -1,0 +1,60 @@
+Public Class GridLayoutTests
+
+    Private Function Layout(ByVal code As String) As DataTable
+        Return SQL_GetDataTable("SELECT varName, varHeaderName, intWidth, intSequence, varHidden FROM SysDGV WHERE varCode = @c ORDER BY intSequence", New SqlClient.SqlParameter("@c", code))
+    End Function
+
+    Private Function Cells(ByVal gm As frmGridManager, ByVal varName As String) As DataGridViewCellCollection
+        Return gm.gvResult.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("varName").Value = varName).Cells
+    End Function
+
+    <Fact>
+    Public Sub RegisteredGrid_GetsSysDGVRows_CtrlF11GridManagerSavesLayout()
+        Ui.Start()
+        Ui.Connect()
+        Dim code As String = "GRID_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim host As New Form
+        Dim gv As New DataGridView With {.Dock = DockStyle.Fill}
+        host.Controls.Add(gv)
+        host.Show()
+
+        ' Binding a registered grid writes its SysDGV rows; intID and audit columns come out hidden.
+        fct_dgvRegister(gv, code)
+        gv.DataSource = SQL_GetDataTable("SELECT intID, varCode, varName, intCreatedBy, dtModifyDate FROM Mas_AgentTbl")
+        Dim dt As DataTable = Layout(code)
+        Assert.Equal({"intID", "varCode", "varName", "intCreatedBy", "dtModifyDate"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("varName"))))
+        Assert.Equal({"Y", "N", "N", "Y", "Y"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("varHidden"))))
+        Assert.False(gv.Columns("intID").Visible)
+        Assert.Equal("Name", gv.Columns("varName").HeaderText)
+
+        ' Ctrl+F11 on the grid opens the grid manager for it.
+        gv.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(gv, {New KeyEventArgs(Keys.Control Or Keys.F11)})
+        Ui.Pump()
+        Dim gm As frmGridManager = Application.OpenForms.OfType(Of frmGridManager).Single()
+
+        ' Rename, widen and move varName to the front; hide varCode.
+        Cells(gm, "varName")("varHeaderName").Value = "Agent Name"
+        Cells(gm, "varName")("intWidth").Value = 150
+        Cells(gm, "varName")("intSequence").Value = 0
+        Cells(gm, "varCode")("varHidden").Value = "Y"
+        gm.btnSave.PerformClick()
+        Ui.Pump()
+
+        Assert.Equal("varName", gv.Columns(0).Name)
+        Assert.Equal("Agent Name", gv.Columns("varName").HeaderText)
+        Assert.Equal(150, gv.Columns("varName").Width)
+        Assert.False(gv.Columns("varCode").Visible)
+        dt = Layout(code)
+        Assert.Equal({"varName", "Agent Name", 150, 0, "N"}, dt.Rows(0).ItemArray)
+        Assert.Equal("Y", dt.Select("varName = 'varCode'")(0)("varHidden"))
+
+        ' Default drops unsaved edits and reloads what SysDGV holds.
+        Cells(gm, "varName")("varHeaderName").Value = "Unsaved"
+        gm.btnDefault.PerformClick()
+        Assert.Equal("Agent Name", Cells(gm, "varName")("varHeaderName").Value)
+        Assert.Empty(Ui.Messages)
+        gm.Close()
+        host.Close()
+    End Sub
+
+End Class
