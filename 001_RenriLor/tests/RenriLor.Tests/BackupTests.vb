@@ -1,6 +1,5 @@
 Public Class BackupTests
 
-    ' The clicks run after the helper's timer tick (BeginInvoke), so that the timer can close the message box.
     <Fact>
     Public Sub Backup_WritesTheDatabaseToTheFile()
         Ui.Start()
@@ -9,11 +8,11 @@ Public Class BackupTests
         SQL_ExecuteNonQuery("INSERT INTO Mas_CustomerTbl (varCode, varName, charStatus, intCreatedBy, dtCreatedDate, intModifyBy, dtModifyDate) VALUES (@code, 'Backup customer', 'A', 0, GETDATE(), 0, GETDATE())", New SqlClient.SqlParameter("@code", code))
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), code & ".bak")
 
-        Ui.OnShown(Of frmBackup)(Sub(f) f.BeginInvoke(New Action(Sub()
-                                                                 f.txtPath.Text = file
-                                                                 f.btnBackup.PerformClick()
-                                                                 f.Close()
-                                                             End Sub)))
+        Ui.OnShown(Of frmBackup)(Sub(f)
+                                     f.txtPath.Text = file
+                                     f.btnBackup.PerformClick()
+                                     f.Close()
+                                 End Sub)
         Dim frm As New frmBackup
         frm.ShowDialog()
 
@@ -29,11 +28,11 @@ Public Class BackupTests
     Public Sub Backup_EmptyPath_ShowsMessageAndWritesNothing()
         Ui.Start()
         Ui.Connect()
-        Ui.OnShown(Of frmBackup)(Sub(f) f.BeginInvoke(New Action(Sub()
-                                                                 f.txtPath.Text = ""
-                                                                 f.btnBackup.PerformClick()
-                                                                 f.Close()
-                                                             End Sub)))
+        Ui.OnShown(Of frmBackup)(Sub(f)
+                                     f.txtPath.Text = ""
+                                     f.btnBackup.PerformClick()
+                                     f.Close()
+                                 End Sub)
         Dim frm As New frmBackup
         frm.ShowDialog()
 

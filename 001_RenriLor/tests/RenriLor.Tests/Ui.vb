@@ -30,7 +30,8 @@ Public Module Ui
             ElseIf handlers.ContainsKey(f.GetType()) Then
                 Dim action As Action(Of Form) = handlers(f.GetType())
                 handlers.Remove(f.GetType())
-                action(f)
+                ' Run after this tick, so that message boxes the action opens are closed too.
+                f.BeginInvoke(New Action(Sub() action(f)))
             End If
         Next
     End Sub
