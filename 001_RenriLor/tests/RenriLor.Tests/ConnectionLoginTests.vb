@@ -112,9 +112,7 @@ Public Class ConnectionLoginTests
         LogIn(f, loginID, "pw1")
         Dim userID As Long = gv_intUserID
         Dim afterCheck As Object = Nothing
-        ' Posted, so that the message boxes come up outside the helper's timer tick.
-        Ui.OnShown(Of frmChangePassword)(Sub(c) c.BeginInvoke(New MethodInvoker(
-            Sub()
+        Ui.OnShown(Of frmChangePassword)(Sub(c)
                 c.txtOldPassword.Text = "pw1"
                 c.txtNewPassword.Text = "pw2"
                 c.txtConfirmPassword.Text = "pw3"
@@ -122,7 +120,7 @@ Public Class ConnectionLoginTests
                 afterCheck = SQL_ExecuteScalar("SELECT varPassword FROM Sys_UserTbl WHERE intID = @intID", New SqlClient.SqlParameter("@intID", userID))
                 c.txtConfirmPassword.Text = "pw2"
                 c.btnSave.PerformClick()
-            End Sub)))
+            End Sub)
         main.mnuChangePassword.PerformClick()
 
         Assert.Equal("pw1", afterCheck)
