@@ -18,6 +18,7 @@ Public Class MenuTests
         IO.File.Delete(Application.StartupPath & "/AppSettings.xml")
         gv_intUserID = 1
         gv_strIsAdmin = strIsAdmin
+        f.Sub_CheckAccess()
         Return f
     End Function
 
@@ -30,6 +31,7 @@ Public Class MenuTests
     Public Sub ShortcutKeysAndMenu_ForAUser_LeaveSetupClosed()
         Dim f As frmMain = StartMain("N")
         Try
+            Assert.False(f.mnuSetup.Enabled)
             Raise(f, "OnKeyDown", New KeyEventArgs(Keys.F1))
             Dim m As frmMenu = f.MdiChildren.OfType(Of frmMenu).Single()
             Assert.False(m.llblSetupAgent.Enabled)
@@ -58,6 +60,9 @@ Public Class MenuTests
     Public Sub ShortcutKeysAndMenu_ForAnAdministrator_OpenSetupScreens()
         Dim f As frmMain = StartMain("Y")
         Try
+            ' Data migration is reached through Setup alone, which only administrators get.
+            Assert.True(f.mnuSetup.Enabled)
+            Assert.Contains(f.mnuDataMigration, f.mnuSetup.DropDownItems.Cast(Of ToolStripItem)())
             Raise(f, "OnKeyDown", New KeyEventArgs(Keys.F1))
             Dim m As frmMenu = f.MdiChildren.OfType(Of frmMenu).Single()
             Assert.True(m.llblSetupAgent.Enabled)
