@@ -18,8 +18,13 @@ Public Class frmCustomerService
     End Sub
 
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
-        ' Auto_SearchCustomer shows "Customer not found." itself.
-        If Auto_SearchCustomer(txtCode.Text) = False Then Exit Sub
+        ' Auto_SearchCustomer shows "Customer not found." itself; the screen then stops pointing at
+        ' the customer shown before, and what was typed stays.
+        If Auto_SearchCustomer(txtCode.Text) = False Then
+            intID = 0
+            Call Sub_LoadHistory()
+            Exit Sub
+        End If
         Call Sub_LoadCustomer()
     End Sub
 

@@ -61,7 +61,7 @@ Partial Class frmLogin
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(261, 16)
         Me.Label4.TabIndex = 6
-        Me.Label4.Text = "Copyright (c) 2016, AlsaRa Water Sdn Bhd"
+        Me.Label4.Text = "Copyright (c) 2016"
         '
         'btnLogin
         '
@@ -135,7 +135,7 @@ Partial Class frmLogin
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(127, 16)
         Me.Label1.TabIndex = 0
-        Me.Label1.Text = "AlsaRa CRM - Login"
+        Me.Label1.Text = "Login"
         '
         'PictureBox1
         '

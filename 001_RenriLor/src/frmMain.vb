@@ -28,6 +28,7 @@ Public Class frmMain
 
         ' Login opens as a modeless MDI child, so Load returns and the main window is shown behind
         ' it.
+        Call Sub_CheckAccess()
         Call Sub_ShowLogin()
     End Sub
 

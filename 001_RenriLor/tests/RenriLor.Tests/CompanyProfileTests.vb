@@ -4,7 +4,7 @@ Public Class CompanyProfileTests
     Public Sub CompanyProfile_SavedAndReadBack()
         Ui.Start()
         Ui.Connect()
-        Dim name As String = "AlsaRa " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim name As String = "Company " & Guid.NewGuid().ToString("N").Substring(0, 8)
 
         Ui.OnShown(Of frmCompanyProfile)(Sub(f)
                                               f.txtName.Text = name

@@ -74,14 +74,31 @@ Public Class CustomerServiceTests
     End Sub
 
     <Fact>
-    Public Sub UnknownCodeShowsCustomerNotFound()
+    Public Sub UnknownCodeShowsCustomerNotFoundAndLeavesTheEarlierCustomer()
         Dim f As frmCustomerService = OpenForm()
+        Dim first As String = "CS" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim typed As String = "NEW" & Guid.NewGuid().ToString("N").Substring(0, 8)
         Try
-            f.txtName.Text = "left alone"
-            f.txtCode.Text = "NONE" & Guid.NewGuid().ToString("N").Substring(0, 8)
+            f.btnNew.PerformClick()
+            f.txtCode.Text = first
+            f.txtName.Text = "First Customer"
+            f.btnSave.PerformClick()
+
+            ' After the message, what was typed stays, but the screen no longer points at the first.
+            f.txtCode.Text = typed
+            f.txtName.Text = "Typed Customer"
             f.btnSearch.PerformClick()
             Assert.Equal("Customer not found.", Ui.Messages.Last())
-            Assert.Equal("left alone", f.txtName.Text)
+            Assert.Equal("Typed Customer", f.txtName.Text)
+            Assert.Equal(0, f.gvHistory.Rows.Count)
+            f.btnAddResponse.PerformClick()
+            Assert.Equal("Please search or save a customer first.", Ui.Messages.Last())
+
+            f.btnSave.PerformClick()
+            Dim dt As DataTable = SQL_GetDataTable("SELECT varCode, varName FROM Mas_CustomerTbl WHERE varCode IN (@a, @b) ORDER BY varName", New SqlClient.SqlParameter("@a", first), New SqlClient.SqlParameter("@b", typed))
+            Assert.Equal(2, dt.Rows.Count)
+            Assert.Equal({first, "First Customer"}, dt.Rows(0).ItemArray)
+            Assert.Equal({typed, "Typed Customer"}, dt.Rows(1).ItemArray)
         Finally
             f.Close()
         End Try

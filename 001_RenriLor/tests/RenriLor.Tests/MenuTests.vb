@@ -16,6 +16,9 @@ Public Class MenuTests
         f.Show()
         Ui.Pump()
         IO.File.Delete(Application.StartupPath & "/AppSettings.xml")
+        ' Before anyone logs in, Load itself leaves Setup and Features closed.
+        Assert.False(f.mnuSetup.Enabled)
+        Assert.False(f.mnuFeatures.Enabled)
         gv_intUserID = 1
         gv_strIsAdmin = strIsAdmin
         f.Sub_CheckAccess()
@@ -32,6 +35,7 @@ Public Class MenuTests
         Dim f As frmMain = StartMain("N")
         Try
             Assert.False(f.mnuSetup.Enabled)
+            Assert.True(f.mnuFeatures.Enabled)
             Raise(f, "OnKeyDown", New KeyEventArgs(Keys.F1))
             Dim m As frmMenu = f.MdiChildren.OfType(Of frmMenu).Single()
             Assert.False(m.llblSetupAgent.Enabled)
