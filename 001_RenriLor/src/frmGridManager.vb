@@ -239,6 +239,29 @@ Public Class frmGridManager
         dgv.DataSource = old
         dgv.DataSource = ppt
     End Sub
+    ' Show a drop-down's display text for its stored letter, and store the letter for a chosen text.
+    ' On .NET Framework the combo cell maps both ways itself, so these find nothing to change;
+    ' under Mono, which maps neither way, they do it.
+    Private Sub gvResult_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles gvResult.CellFormatting
+        Dim ppt_Value As Object = fct_ComboMap(e.ColumnIndex, "Value", "Display", e.Value)
+        If ppt_Value Is Nothing Then Exit Sub
+        e.Value = ppt_Value
+        e.FormattingApplied = True
+    End Sub
+    Private Sub gvResult_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles gvResult.CellValueChanged
+        If e.RowIndex < 0 Then Exit Sub
+        Dim ppt_Value As Object = fct_ComboMap(e.ColumnIndex, "Display", "Value", gvResult.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
+        If ppt_Value IsNot Nothing Then gvResult.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = ppt_Value
+    End Sub
+    ' Looks a value up in a drop-down column's own table; Nothing for other columns or no match.
+    Private Function fct_ComboMap(ByVal intColumn As Integer, ByVal strFrom As String, ByVal strTo As String, ByVal value As Object) As Object
+        Dim ppt_DropDown As DataGridViewComboBoxColumn = TryCast(gvResult.Columns(intColumn), DataGridViewComboBoxColumn)
+        If ppt_DropDown Is Nothing Then Return Nothing
+        For Each ppt_Row As DataRow In CType(ppt_DropDown.DataSource, DataTable).Rows
+            If ppt_Row(strFrom).Equals(value) Then Return ppt_Row(strTo)
+        Next
+        Return Nothing
+    End Function
     ' Close form
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
         Me.Close()

@@ -57,4 +57,54 @@ Public Class GridLayoutTests
         host.Close()
     End Sub
 
+    ''' <summary>Picks an item in a combo cell of the manager as a user does, through its editing control.</summary>
+    Private Sub Choose(ByVal gm As frmGridManager, ByVal c As DataGridViewCell, ByVal strItem As String)
+        gm.gvResult.CurrentCell = c
+        gm.gvResult.BeginEdit(True)
+        Dim cbo As ComboBox = CType(gm.gvResult.EditingControl, ComboBox)
+        cbo.SelectedIndex = cbo.FindStringExact(strItem)
+        gm.gvResult.EndEdit()
+    End Sub
+
+    <Fact>
+    Public Sub GridManager_ChoicesInItsDropDownsShowAndHideAgentColumns_EscapeCloses()
+        Ui.Start()
+        Ui.Connect()
+        Dim f As New frmAgent
+        f.Show()
+        Ui.Pump()
+        Try
+            Assert.False(f.gvResult.Columns("intID").Visible)
+            f.gvResult.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.gvResult, {New KeyEventArgs(Keys.Control Or Keys.F11)})
+            Ui.Pump()
+            Dim gm As frmGridManager = Application.OpenForms.OfType(Of frmGridManager).Single()
+            Assert.Equal({"Yes", "Textbox", "Left"}, {Cells(gm, "intID")("varHidden").FormattedValue, Cells(gm, "intID")("varColumnType").FormattedValue, Cells(gm, "intID")("varAlignment").FormattedValue})
+
+            Choose(gm, Cells(gm, "intID")("varHidden"), "No")
+            Choose(gm, Cells(gm, "varTel")("varHidden"), "Yes")
+            gm.btnSave.PerformClick()
+            Ui.Pump()
+            Assert.Equal({"N", "Y"}, Layout("AGENT").Select("varName IN ('intID', 'varTel')", "varName").Select(Function(r) CStr(r("varHidden"))))
+            Assert.True(f.gvResult.Columns("intID").Visible)
+            Assert.False(f.gvResult.Columns("varTel").Visible)
+
+            ' Escape, pressed in the manager's grid, closes it.
+            Dim m As Message = Message.Create(gm.gvResult.Handle, &H100, New IntPtr(Keys.Escape), IntPtr.Zero)
+            gm.gvResult.GetType().GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(gm.gvResult, {m})
+            Ui.Pump()
+            Assert.True(gm.IsDisposed)
+            f.Close()
+
+            f = New frmAgent
+            f.Show()
+            Ui.Pump()
+            Assert.True(f.gvResult.Columns("intID").Visible)
+            Assert.False(f.gvResult.Columns("varTel").Visible)
+            Assert.Empty(Ui.Messages)
+        Finally
+            f.Close()
+            SQL_ExecuteNonQuery("DELETE FROM SysDGV WHERE varCode = 'AGENT'")
+        End Try
+    End Sub
+
 End Class
