@@ -25,10 +25,10 @@ Public Class frmMain
         Loop
 
         Me.MinimumSize = New Size(1200, 700)
+        Call Sub_CheckAccess()
 
         ' Login opens as a modeless MDI child, so Load returns and the main window is shown behind
         ' it.
-        Call Sub_CheckAccess()
         Call Sub_ShowLogin()
     End Sub
 
