@@ -14,6 +14,8 @@ Public Class frmDataMigration
         Dim CustomerDT As New DataTable
 
         Try
+            ' The copy pumps events between rows, so the button is off until it ends.
+            btnMigrateNow.Enabled = False
 
             ' A NULL Agent_Code also fails the <> test, so only agents with a non-empty code are
             ' copied.
@@ -138,6 +140,8 @@ Public Class frmDataMigration
         Catch ex As Exception
             ' Any error stops the remaining rows. Rows already sent are not undone here.
             MsgBox(ex.Message)
+        Finally
+            btnMigrateNow.Enabled = True
         End Try
     End Sub
 

@@ -8,6 +8,10 @@ Public Class frmGridManager
             AddHandler dgv.ColumnWidthChanged, AddressOf dgv_ColumnWidthChanged
         End Set
     End Property
+    ' The parent grid outlives this dialog, so its handler goes when the dialog closes.
+    Private Sub frmGridManager_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        RemoveHandler dgv.ColumnWidthChanged, AddressOf dgv_ColumnWidthChanged
+    End Sub
     ' Update width on sysdgv when parent grid column is resized
     Private Sub dgv_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs)
         ' A resize in the parent grid is copied only into the row whose varName matches the column
@@ -206,11 +210,11 @@ Public Class frmGridManager
         ' changes nothing.
         For i As Integer = 0 To gvResult.RowCount - 1 Step 1
             ppt_Row = gvResult.Rows(i)
-            SQL_ExecuteNonQuery("Update SysDGV set varHeaderName='" & ppt_Row.Cells("varHeaderName").Value.replace("'", "''") & "',intWidth=" & _
-                                fct_SqlInt(ppt_Row.Cells("intWidth").Value) & ",varAlignment='" & fct_SqlText(ppt_Row.Cells("varAlignment").Value) & "',intSequence=" & _
-                                fct_SqlInt(ppt_Row.Cells("intSequence").Value) & ",varHidden='" & fct_SqlText(ppt_Row.Cells("varHidden").Value) & "',varNullValue='" & _
-                                ppt_Row.Cells("varNullValue").Value.replace("'", "''") & "',varDynamicWidth='" & fct_SqlText(ppt_Row.Cells("varDynamicWidth").Value) & "',varReadOnly='" & _
-                                fct_SqlText(ppt_Row.Cells("varReadOnly").Value) & "',varFormat='" & ppt_Row.Cells("varFormat").Value.ToString.Replace("'", "''") & "',varColumnType='" & _
+            SQL_ExecuteNonQuery("Update SysDGV set varHeaderName='" & fct_SqlText(ppt_Row.Cells("varHeaderName").Value) & "',intWidth=ISNULL(" & _
+                                fct_SqlInt(ppt_Row.Cells("intWidth").Value) & ",intWidth),varAlignment='" & fct_SqlText(ppt_Row.Cells("varAlignment").Value) & "',intSequence=ISNULL(" & _
+                                fct_SqlInt(ppt_Row.Cells("intSequence").Value) & ",intSequence),varHidden='" & fct_SqlText(ppt_Row.Cells("varHidden").Value) & "',varNullValue='" & _
+                                fct_SqlText(ppt_Row.Cells("varNullValue").Value) & "',varDynamicWidth='" & fct_SqlText(ppt_Row.Cells("varDynamicWidth").Value) & "',varReadOnly='" & _
+                                fct_SqlText(ppt_Row.Cells("varReadOnly").Value) & "',varFormat='" & fct_SqlText(ppt_Row.Cells("varFormat").Value) & "',varColumnType='" & _
                                 fct_SqlText(ppt_Row.Cells("varColumnType").Value) & "' where varCode='" & dgv.Tag.replace("'", "''") & "' AND varName='" & _
                                 ppt_Row.Cells("varName").Value.replace("'", "''") & "'")
         Next
@@ -219,9 +223,9 @@ Public Class frmGridManager
     End Sub
     ' Numeric cell value as SQL integer literal
     Private Function fct_SqlInt(ByVal value As Object) As String
-        ' Nothing and DBNull give an empty string. Other values go through CInt, so "80" gives 80,
-        ' "12.5" rounds to 12, and non-numeric text throws.
-        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        ' Nothing and DBNull give NULL, so a cleared cell keeps the stored number. Other values go
+        ' through CInt, so "80" gives 80, "12.5" rounds to 12, and non-numeric text throws.
+        If value Is Nothing OrElse IsDBNull(value) Then Return "NULL"
         Return CInt(value).ToString(System.Globalization.CultureInfo.InvariantCulture)
     End Function
     ' Text cell value with quotes doubled for a SQL string literal

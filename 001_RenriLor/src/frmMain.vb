@@ -22,6 +22,7 @@ Public Class frmMain
         Do Until SQL_TestConnection() = True
             Dim f As New frmConnection
             f.ShowDialog()
+            f.Dispose()
         Loop
 
         Me.MinimumSize = New Size(1200, 700)
@@ -189,6 +190,7 @@ Public Class frmMain
                 gv_strSQLPassword = ""
                 Dim frm As New frmConnection
                 frm.ShowDialog()
+                frm.Dispose()
             End If
 
         Catch ex As Exception
@@ -202,13 +204,14 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Setup needs an administrator, and Features needs any login. Reporting and Help are never
-    ''' changed here.
+    ''' Setup, customer details and backup need an administrator, as their keys do; Features and
+    ''' Reporting need any login. Help itself is never changed here.
     ''' </summary>
     Sub Sub_CheckAccess()
         If gv_intUserID = 0 Then
             mnuSetup.Enabled = False
             mnuFeatures.Enabled = False
+            mnuReporting.Enabled = False
         Else
             If gv_strIsAdmin = "Y" Then
                 mnuSetup.Enabled = True
@@ -217,7 +220,10 @@ Public Class frmMain
             End If
 
             mnuFeatures.Enabled = True
+            mnuReporting.Enabled = True
         End If
+        mnuViewCustomerDetails.Enabled = mnuSetup.Enabled
+        mnuBackup.Enabled = mnuSetup.Enabled
     End Sub
 
     Private Sub mnuViewCustomerDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewCustomerDetails.Click

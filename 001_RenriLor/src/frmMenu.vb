@@ -3,16 +3,18 @@ Imports RenriLor.mod_General
 Public Class frmMenu
     Private Sub frmMenu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ' Only the exact value "Y" enables setup; any other value, including empty, disables these
-        ' links.
+        ' Only the exact value "Y" enables setup and customer details (F3); any other value,
+        ' including empty, disables these links.
         If gv_strIsAdmin = "Y" Then
             llblSetupAgent.Enabled = True
             llblSetupResponse.Enabled = True
             llblSetupSystemUser.Enabled = True
+            llblViewCustomerDetails.Enabled = True
         Else
             llblSetupAgent.Enabled = False
             llblSetupResponse.Enabled = False
             llblSetupSystemUser.Enabled = False
+            llblViewCustomerDetails.Enabled = False
         End If
 
     End Sub

@@ -370,7 +370,7 @@ Module mod_General
         wholeWord = Words_1_all(dol)
 
         If Len(wholeWord) = 0 Then
-            wholeWord = ""
+            wholeWord = "Zero"
         End If
 
         ' CShort rounds rather than truncates, so a fraction beyond two places is rounded: 0.678
@@ -715,6 +715,8 @@ Module mod_General
     ''' </summary>
     Public Function fct_SendEmail(ByVal strEmailTo As String, ByVal strCCTo As String, ByVal strBCCTo As String,
                                   ByVal strTitle As String, ByVal strContent As String, Optional ByVal strAttachment As String = "") As Boolean
+        Dim objMail As System.Net.Mail.SmtpClient = Nothing
+        Dim objMessage As System.Net.Mail.MailMessage = Nothing
 
         Try
 
@@ -728,11 +730,11 @@ Module mod_General
                 Return False
             End If
 
-            Dim objMail As New System.Net.Mail.SmtpClient
+            objMail = New System.Net.Mail.SmtpClient
             ' To, CC and BCC are each parsed as one MailAddress, so each takes a single address.
             Dim objToAddress As New System.Net.Mail.MailAddress(strEmailTo)
             Dim objFromAddress As New System.Net.Mail.MailAddress(gv_strEmailAccount)
-            Dim objMessage As New System.Net.Mail.MailMessage(objFromAddress, objToAddress)
+            objMessage = New System.Net.Mail.MailMessage(objFromAddress, objToAddress)
 
             ' The body is sent as HTML, so markup characters in the content are interpreted.
             objMessage.IsBodyHtml = True
@@ -779,6 +781,13 @@ Module mod_General
         Catch ex As Exception
             MsgBox(ex.Message)
             Return False
+        Finally
+            ' Disposing the attachments closes the attached file, sent or not.
+            If objMessage IsNot Nothing Then
+                objMessage.Attachments.Dispose()
+                objMessage.Dispose()
+            End If
+            If objMail IsNot Nothing Then objMail.Dispose()
         End Try
 
     End Function

@@ -37,6 +37,10 @@ Public Class GridLayoutTests
         Cells(gm, "varName")("intWidth").Value = 150
         Cells(gm, "varName")("intSequence").Value = 0
         Cells(gm, "varCode")("varHidden").Value = "Y"
+        ' Empty texts and a cleared width are saved too: the texts as empty, the width as it was.
+        For Each c As String In {"varHeaderName", "varNullValue", "varFormat", "intWidth"}
+            Cells(gm, "intCreatedBy")(c).Value = DBNull.Value
+        Next
         gm.btnSave.PerformClick()
         Ui.Pump()
 
@@ -47,6 +51,7 @@ Public Class GridLayoutTests
         dt = Layout(code)
         Assert.Equal({"varName", "Agent Name", 150, 0, "N"}, dt.Rows(0).ItemArray)
         Assert.Equal("Y", dt.Select("varName = 'varCode'")(0)("varHidden"))
+        Assert.Equal({"intCreatedBy", "", 100, 4, "Y"}, dt.Select("varName = 'intCreatedBy'")(0).ItemArray)
 
         ' Default drops unsaved edits and reloads what SysDGV holds.
         Cells(gm, "varName")("varHeaderName").Value = "Unsaved"

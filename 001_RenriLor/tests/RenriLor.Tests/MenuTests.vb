@@ -16,9 +16,11 @@ Public Class MenuTests
         f.Show()
         Ui.Pump()
         IO.File.Delete(Application.StartupPath & "/AppSettings.xml")
-        ' Before anyone logs in, Load itself leaves Setup and Features closed.
+        ' Before anyone logs in, Load itself leaves Setup, Features, Reporting and Help > Backup closed.
         Assert.False(f.mnuSetup.Enabled)
         Assert.False(f.mnuFeatures.Enabled)
+        Assert.False(f.mnuReporting.Enabled)
+        Assert.False(f.mnuBackup.Enabled)
         gv_intUserID = 1
         gv_strIsAdmin = strIsAdmin
         f.Sub_CheckAccess()
@@ -36,11 +38,16 @@ Public Class MenuTests
         Try
             Assert.False(f.mnuSetup.Enabled)
             Assert.True(f.mnuFeatures.Enabled)
+            ' Customer details (F3) and backup are for administrators, in the menus as by key.
+            Assert.True(f.mnuReporting.Enabled)
+            Assert.False(f.mnuViewCustomerDetails.Enabled)
+            Assert.False(f.mnuBackup.Enabled)
             Raise(f, "OnKeyDown", New KeyEventArgs(Keys.F1))
             Dim m As frmMenu = f.MdiChildren.OfType(Of frmMenu).Single()
             Assert.False(m.llblSetupAgent.Enabled)
             Assert.False(m.llblSetupResponse.Enabled)
             Assert.False(m.llblSetupSystemUser.Enabled)
+            Assert.False(m.llblViewCustomerDetails.Enabled)
 
             Raise(f, "OnKeyDown", New KeyEventArgs(Keys.F4))
             Assert.Empty(f.MdiChildren.OfType(Of frmAgent))
@@ -67,9 +74,12 @@ Public Class MenuTests
             ' Data migration is reached through Setup alone, which only administrators get.
             Assert.True(f.mnuSetup.Enabled)
             Assert.Contains(f.mnuDataMigration, f.mnuSetup.DropDownItems.Cast(Of ToolStripItem)())
+            Assert.True(f.mnuViewCustomerDetails.Enabled)
+            Assert.True(f.mnuBackup.Enabled)
             Raise(f, "OnKeyDown", New KeyEventArgs(Keys.F1))
             Dim m As frmMenu = f.MdiChildren.OfType(Of frmMenu).Single()
             Assert.True(m.llblSetupAgent.Enabled)
+            Assert.True(m.llblViewCustomerDetails.Enabled)
 
             Raise(m.llblSetupResponse, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(m.llblSetupResponse.Links(0)))
             Assert.Single(f.MdiChildren.OfType(Of frmResponse))

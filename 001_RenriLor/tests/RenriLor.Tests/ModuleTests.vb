@@ -41,10 +41,16 @@ Public Class ModuleTests
             Assert.False(fct_SendEmail("", "", "", "t", "b"))
             Assert.Equal("Receipiant is not key in correctly.", Ui.Messages.Last())
 
-            Assert.True(fct_SendEmail("customer@example.com", "cc@example.com", "", "Appointment", "<b>See you</b>"), String.Join("|", Ui.Messages))
+            Dim att As String = Path.Combine(Path.GetTempPath(), "note-" & Guid.NewGuid().ToString("N") & ".txt")
+            File.WriteAllText(att, "note")
+            Assert.True(fct_SendEmail("customer@example.com", "cc@example.com", "", "Appointment", "<b>See you</b>", att), String.Join("|", Ui.Messages))
+            ' The attached file is let go once the mail is sent.
+            File.WriteAllText(att, "sent")
+            File.Delete(att)
             Threading.Thread.Sleep(500)
             Dim mail As String = File.ReadAllText(Directory.GetFiles(dir).Single())
             Assert.Contains("Subject: Appointment", mail)
+            Assert.Contains(Path.GetFileName(att), mail)
             Assert.Contains("customer@example.com", mail)
             Assert.Contains("cc@example.com", mail)
         Finally
