@@ -69,8 +69,8 @@ Public Class frmProjectDownloader
             da.Fill(DT)
 
             strPrj_Folder = pv_strProjectFolder
-            If Mid(strPrj_Folder, Len(strPrj_Folder) - 1, 1) = "\" Or Mid(strPrj_Folder, Len(strPrj_Folder) - 1, 1) = "/" Then
-                strPrj_Folder = Mid(strPrj_Folder, 2, Len(strPrj_Folder))
+            If Strings.Right(strPrj_Folder, 1) = "\" Or Strings.Right(strPrj_Folder, 1) = "/" Then
+                strPrj_Folder = Mid(strPrj_Folder, 1, Len(strPrj_Folder) - 1)
             End If
 
             For x = 0 To DT.Rows.Count - 1
@@ -83,7 +83,7 @@ Public Class frmProjectDownloader
                 If drow_found.Length > 0 Then
                     If Format(CDate(drow_found(0)("dtFileDate")), "yyyyMMddHHmmss") <= Format(DT.Rows(x)("dtCreatedDate"), "yyyyMMddHHmmss") Then
 
-                        strSubFolder = DT.Rows(x)("varFullFileName").ToString.Replace(DT.Rows(x)("varFileName"), "")
+                        strSubFolder = Mid(DT.Rows(x)("varFullFileName"), 1, InStrRev(DT.Rows(x)("varFullFileName"), DT.Rows(x)("varFileName")) - 1)
                         strSubFolder = strPrj_Folder & strSubFolder
                         If Directory.Exists(strSubFolder) = False Then
                             Directory.CreateDirectory(strSubFolder)
@@ -101,7 +101,7 @@ Public Class frmProjectDownloader
                         drow_found(0).AcceptChanges()
                     End If
                 Else
-                    strSubFolder = DT.Rows(x)("varFullFileName").ToString.Replace(DT.Rows(x)("varFileName"), "")
+                    strSubFolder = Mid(DT.Rows(x)("varFullFileName"), 1, InStrRev(DT.Rows(x)("varFullFileName"), DT.Rows(x)("varFileName")) - 1)
                     strSubFolder = strPrj_Folder & strSubFolder
                     If Directory.Exists(strSubFolder) = False Then
                         Directory.CreateDirectory(strSubFolder)

@@ -21,8 +21,11 @@ Public Class DownloaderTests
         End Using
     End Sub
 
-    ''' <summary>Copies the program into a new folder; with a project code, writes its Config.xml.</summary>
-    Private Function NewRunFolder(ByVal strProject As String) As String
+    ''' <summary>
+    ''' Copies the program into a new folder; with a project code, writes its Config.xml and the
+    ''' target Project/start.sh, which leaves started.txt behind.
+    ''' </summary>
+    Private Function NewRunFolder(ByVal strProject As String, Optional ByVal strFolder As String = "/Project") As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "solbevex-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         For Each f As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
@@ -37,8 +40,11 @@ Public Class DownloaderTests
                 dt.Columns.Add(c)
             Next
             Dim b As New SqlClient.SqlConnectionStringBuilder(strCnn)
-            dt.Rows.Add(b.DataSource, b.InitialCatalog, b.UserID, b.Password, strProject, dir & "/Project", dir & "/Project/start.sh")
+            dt.Rows.Add(b.DataSource, b.InitialCatalog, b.UserID, b.Password, strProject, dir & strFolder, dir & "/Project/start.sh")
             ds.WriteXml(Path.Combine(dir, "Config.xml"))
+            Directory.CreateDirectory(dir & "/Project")
+            File.WriteAllText(dir & "/Project/start.sh", "#!/bin/sh" & vbLf & "echo started > " & dir & "/started.txt" & vbLf)
+            Process.Start("chmod", "+x " & dir & "/Project/start.sh").WaitForExit()
         End If
         Return dir
     End Function
@@ -61,9 +67,6 @@ Public Class DownloaderTests
         Execute(sql, strProject, "evil.txt", "/../evil.txt", Text.Encoding.ASCII.GetBytes("evil"), dtOld)
 
         Dim dir As String = NewRunFolder(strProject)
-        Directory.CreateDirectory(dir & "/Project")
-        File.WriteAllText(dir & "/Project/start.sh", "#!/bin/sh" & vbLf & "echo started > " & dir & "/started.txt" & vbLf)
-        Process.Start("chmod", "+x " & dir & "/Project/start.sh").WaitForExit()
         Dim p As Process = Run(dir, 60000)
         Assert.True(p.HasExited, "SolbeVex did not end")
         Assert.Equal(New Byte() {0, 1, 2, 255}, File.ReadAllBytes(dir & "/Project/a.bin"))
@@ -81,6 +84,18 @@ Public Class DownloaderTests
         Run(dir, 60000)
         Assert.Equal("new", File.ReadAllText(dir & "/Project/sub/b.txt"))
         Assert.Equal(New Byte() {0, 1, 2, 255}, File.ReadAllBytes(dir & "/Project/a.bin"))
+    End Sub
+
+    <Fact>
+    Public Sub Download_IntoAOneLetterFolder_GivenWithOrWithoutATrailingSlash()
+        Dim strProject As String = "P" & Guid.NewGuid().ToString("N").Substring(0, 10)
+        Execute("INSERT INTO Sys_ProjectFilesTbl (varProjectCode, varFileName, varFullFileName, varbFile, dtCreatedDate) VALUES (@p0, 'a.txt', '/a.txt', @p1, @p2)",
+                strProject, Text.Encoding.ASCII.GetBytes("a"), DateTime.Now)
+        For Each strFolder As String In {"/P", "/Q/"}
+            Dim dir As String = NewRunFolder(strProject, strFolder)
+            Assert.True(Run(dir, 60000).HasExited, "SolbeVex did not end")
+            Assert.Equal("a", File.ReadAllText(dir & strFolder.TrimEnd("/"c) & "/a.txt"))
+        Next
     End Sub
 
     <Fact>
