@@ -28,7 +28,7 @@ Public Class frmGridManager
         If e.KeyCode = Keys.Escape Then Me.Close()
     End Sub
     ' Create Data Grid View over new sysDGV and load initial data
-    Private Sub frmDgvConfigure_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmGridManager_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' ----------------
         ' ---- DGV Components
         ' ----------------

@@ -25,7 +25,7 @@ Partial Class frmMenu
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMenu))
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
-        Me.pnlLogin = New System.Windows.Forms.Panel()
+        Me.pnlMenu = New System.Windows.Forms.Panel()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.llblViewCustomerDetails = New System.Windows.Forms.LinkLabel()
@@ -37,7 +37,7 @@ Partial Class frmMenu
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.pnlLogin.SuspendLayout()
+        Me.pnlMenu.SuspendLayout()
         Me.Panel2.SuspendLayout()
         Me.Panel1.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -54,17 +54,17 @@ Partial Class frmMenu
         Me.ImageList1.Images.SetKeyName(4, "RecycleBin.png")
         Me.ImageList1.Images.SetKeyName(5, "AddNew.png")
         '
-        'pnlLogin
+        'pnlMenu
         '
-        Me.pnlLogin.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.pnlLogin.Controls.Add(Me.Label4)
-        Me.pnlLogin.Controls.Add(Me.Panel2)
-        Me.pnlLogin.Controls.Add(Me.Panel1)
-        Me.pnlLogin.Controls.Add(Me.PictureBox1)
-        Me.pnlLogin.Location = New System.Drawing.Point(124, 163)
-        Me.pnlLogin.Name = "pnlLogin"
-        Me.pnlLogin.Size = New System.Drawing.Size(648, 335)
-        Me.pnlLogin.TabIndex = 0
+        Me.pnlMenu.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.pnlMenu.Controls.Add(Me.Label4)
+        Me.pnlMenu.Controls.Add(Me.Panel2)
+        Me.pnlMenu.Controls.Add(Me.Panel1)
+        Me.pnlMenu.Controls.Add(Me.PictureBox1)
+        Me.pnlMenu.Location = New System.Drawing.Point(124, 163)
+        Me.pnlMenu.Name = "pnlMenu"
+        Me.pnlMenu.Size = New System.Drawing.Size(648, 335)
+        Me.pnlMenu.TabIndex = 0
         '
         'Label4
         '
@@ -204,7 +204,7 @@ Partial Class frmMenu
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(894, 671)
-        Me.Controls.Add(Me.pnlLogin)
+        Me.Controls.Add(Me.pnlMenu)
         Me.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -215,8 +215,8 @@ Partial Class frmMenu
         Me.Name = "frmMenu"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Main Menu"
-        Me.pnlLogin.ResumeLayout(False)
-        Me.pnlLogin.PerformLayout()
+        Me.pnlMenu.ResumeLayout(False)
+        Me.pnlMenu.PerformLayout()
         Me.Panel2.ResumeLayout(False)
         Me.Panel2.PerformLayout()
         Me.Panel1.ResumeLayout(False)
@@ -226,7 +226,7 @@ Partial Class frmMenu
 
     End Sub
     Friend WithEvents ImageList1 As ImageList
-    Friend WithEvents pnlLogin As Panel
+    Friend WithEvents pnlMenu As Panel
     Friend WithEvents PictureBox1 As PictureBox
     Friend WithEvents Panel2 As Panel
     Friend WithEvents Panel1 As Panel

@@ -19,19 +19,19 @@ Public Class frmMenu
 
     End Sub
 
-    Private Sub frmLogin_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+    Private Sub frmMenu_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         ' Maximising here raises Resize, which re-centres the panel each time the menu regains
         ' focus.
         Me.WindowState = FormWindowState.Maximized
 
     End Sub
 
-    Private Sub frmLogin_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub frmMenu_Resize(sender As Object, e As EventArgs) Handles Me.Resize
 
         ' Centres the 648x335 panel from the outer window size; e.g. 894x671 gives Top 335.5-200
         ' (rounded to 136) and Left 447-330=117.
-        pnlLogin.Top = Me.Height / 2 - 200
-        pnlLogin.Left = Me.Width / 2 - 330
+        pnlMenu.Top = Me.Height / 2 - 200
+        pnlMenu.Left = Me.Width / 2 - 330
     End Sub
 
 #Region "NAVIGATION"

@@ -11,7 +11,7 @@ Public Class frmRptAgentAppointment
     ''' <summary>
     ''' KeyPreview on the form lets Escape reach this handler even when a child control has focus.
     ''' </summary>
-    Private Sub frmAbout_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmRptAgentAppointment_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
