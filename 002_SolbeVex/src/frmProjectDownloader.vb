@@ -7,7 +7,7 @@ Public Class frmProjectDownloader
     Dim pv_strSQLServer As String = ""
     Dim pv_strDatabase As String = ""
     Dim pv_strSQLUserID As String = ""
-    Dim pv_strSQLPassowrd As String = ""
+    Dim pv_strSQLPassword As String = ""
     Dim pv_strProjectCode As String = ""
     Dim pv_strProjectFolder As String = ""
     Dim pv_strProjectTarget As String = ""
@@ -41,7 +41,7 @@ Public Class frmProjectDownloader
         Dim drow_1 As DataRow = Nothing
         Dim drow_found() As DataRow = Nothing
         Try
-            'Load daat files
+            'Load data files
             dt_have.Columns.Add("varFullFileName")
             dt_have.Columns.Add("dtFileDate", GetType(DateTime))
 
@@ -57,7 +57,7 @@ Public Class frmProjectDownloader
             strSQLConnString = strSQLConnString.Replace("[SERVER]", pv_strSQLServer)
             strSQLConnString = strSQLConnString.Replace("[DATABASE]", pv_strDatabase)
             strSQLConnString = strSQLConnString.Replace("[USER]", pv_strSQLUserID)
-            strSQLConnString = strSQLConnString.Replace("[PASSWORD]", pv_strSQLPassowrd)
+            strSQLConnString = strSQLConnString.Replace("[PASSWORD]", pv_strSQLPassword)
             cnn.Close()
             cnn.ConnectionString = strSQLConnString
             cnn.Open()
@@ -155,7 +155,7 @@ Public Class frmProjectDownloader
                     pv_strSQLServer = DS.Tables(0).Rows(0)("SQL_SERVER")
                     pv_strDatabase = DS.Tables(0).Rows(0)("SQL_DATABASE")
                     pv_strSQLUserID = DS.Tables(0).Rows(0)("SQL_USERID")
-                    pv_strSQLPassowrd = DS.Tables(0).Rows(0)("SQL_PASSWORD")
+                    pv_strSQLPassword = DS.Tables(0).Rows(0)("SQL_PASSWORD")
                     pv_strProjectCode = DS.Tables(0).Rows(0)("PROJECT_CODE")
                     pv_strProjectFolder = DS.Tables(0).Rows(0)("PROJECT_FOLDER")
                     pv_strProjectTarget = DS.Tables(0).Rows(0)("PROJECT_TARGET")
