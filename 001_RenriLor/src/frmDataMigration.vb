@@ -8,7 +8,7 @@ Public Class frmDataMigration
     Private Sub btnMigrateNow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMigrateNow.Click
         Dim oleDA As OleDb.OleDbDataAdapter = Nothing
         Dim strSQL As String = ""
-        Dim dt As Integer = 0
+        Dim i As Integer = 0
         Dim CustomerID As Long = 0
         Dim AgentDT As New DataTable
         Dim CustomerDT As New DataTable
@@ -34,15 +34,15 @@ Public Class frmDataMigration
             ' repaint between rows.
             System.Windows.Forms.Application.DoEvents()
 
-            For dt = 0 To AgentDT.Rows.Count - 1
+            For i = 0 To AgentDT.Rows.Count - 1
                 ' Single quotes are doubled so names with apostrophes stay inside the SQL literal.
                 ' The last three arguments are always the same fixed values.
-                strSQL = "EXEC spMas_Agent_InsertUpdate '" & fct_IsNull(AgentDT.Rows(dt)("Agent_Code"), "").ToString.Replace("'", "''") & "','" & fct_IsNull(AgentDT.Rows(dt)("Name"), "").ToString.Replace("'", "''") & "','', 0, 0"
+                strSQL = "EXEC spMas_Agent_InsertUpdate '" & fct_IsNull(AgentDT.Rows(i)("Agent_Code"), "").ToString.Replace("'", "''") & "','" & fct_IsNull(AgentDT.Rows(i)("Name"), "").ToString.Replace("'", "''") & "','', 0, 0"
                 Call SQL_ExecuteNonQuery(strSQL)
 
                 ' For example, "3 of 120" after the third of 120 rows.
-                lblRecords.Text = dt + 1 & " of " & AgentDT.Rows.Count
-                pbProcess.Value = (dt + 1)
+                lblRecords.Text = i + 1 & " of " & AgentDT.Rows.Count
+                pbProcess.Value = (i + 1)
                 System.Windows.Forms.Application.DoEvents()
             Next
 
@@ -57,53 +57,53 @@ Public Class frmDataMigration
             pbProcess.Maximum = CustomerDT.Rows.Count
             System.Windows.Forms.Application.DoEvents()
 
-            For dt = 0 To CustomerDT.Rows.Count - 1
+            For i = 0 To CustomerDT.Rows.Count - 1
                 CustomerID = 0
 
                 strSQL = "EXEC spMas_Customer_InsertUpdate " & vbNewLine
                 'Customer_Code
-                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(dt)("Customer_Code"), "").ToString.Replace("'", "''") & "'," & vbNewLine
+                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(i)("Customer_Code"), "").ToString.Replace("'", "''") & "'," & vbNewLine
                 'Name
-                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(dt)("Name"), "").ToString.Replace("'", "''") & "'," & vbNewLine
+                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(i)("Name"), "").ToString.Replace("'", "''") & "'," & vbNewLine
                 'Address 1
-                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(dt)("Address1"), "").ToString.Replace("'", "''") & "'," & vbNewLine
+                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(i)("Address1"), "").ToString.Replace("'", "''") & "'," & vbNewLine
                 'Address 2
-                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(dt)("Address2"), "").ToString.Replace("'", "''") & "'," & vbNewLine
+                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(i)("Address2"), "").ToString.Replace("'", "''") & "'," & vbNewLine
                 'Address 3
-                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(dt)("Address3"), "").ToString.Replace("'", "''") & "'," & vbNewLine
+                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(i)("Address3"), "").ToString.Replace("'", "''") & "'," & vbNewLine
                 'Post Code
                 strSQL = strSQL & "''," & vbNewLine
                 'State Code
                 strSQL = strSQL & "''," & vbNewLine
                 'State
-                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(dt)("State"), "").ToString.Replace("'", "''") & "'," & vbNewLine
+                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(i)("State"), "").ToString.Replace("'", "''") & "'," & vbNewLine
                 'Area
-                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(dt)("Area"), "").ToString.Replace("'", "''") & "'," & vbNewLine
+                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(i)("Area"), "").ToString.Replace("'", "''") & "'," & vbNewLine
                 'Home Tel
-                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(dt)("Tel_Home"), "").ToString.Replace("'", "''") & "'," & vbNewLine
+                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(i)("Tel_Home"), "").ToString.Replace("'", "''") & "'," & vbNewLine
                 'Mobile Tel
-                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(dt)("Tel_Mobile"), "").ToString.Replace("'", "''") & "'," & vbNewLine
+                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(i)("Tel_Mobile"), "").ToString.Replace("'", "''") & "'," & vbNewLine
                 'Office Tel
-                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(dt)("Tel_Office"), "").ToString.Replace("'", "''") & "'," & vbNewLine
+                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(i)("Tel_Office"), "").ToString.Replace("'", "''") & "'," & vbNewLine
                 'Agent Code
                 strSQL = strSQL & "''," & vbNewLine
                 'Model
-                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(dt)("Model"), "").ToString.Replace("'", "''") & "'," & vbNewLine
+                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(i)("Model"), "").ToString.Replace("'", "''") & "'," & vbNewLine
                 'Serial No
-                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(dt)("SerialNo"), "").ToString.Replace("'", "''") & "'," & vbNewLine
+                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(i)("SerialNo"), "").ToString.Replace("'", "''") & "'," & vbNewLine
                 'Remark
-                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(dt)("Remark"), "").ToString.Replace("'", "''") & "'," & vbNewLine
+                strSQL = strSQL & "'" & fct_IsNull(CustomerDT.Rows(i)("Remark"), "").ToString.Replace("'", "''") & "'," & vbNewLine
                 'Purchase Date
 
-                If IsDBNull(CustomerDT.Rows(dt)("DateofPurchase")) Then
+                If IsDBNull(CustomerDT.Rows(i)("DateofPurchase")) Then
                     ' A missing purchase date is passed as SQL null.
                     strSQL = strSQL & "null," & vbNewLine
-                ElseIf Year(CType(CustomerDT.Rows(dt)("DateofPurchase"), Date)) < 1900 Then
+                ElseIf Year(CType(CustomerDT.Rows(i)("DateofPurchase"), Date)) < 1900 Then
                     ' A year before 1900 is also treated as missing.
                     strSQL = strSQL & "null," & vbNewLine
                 Else
                     ' Sent as text such as "05 Mar 2011".
-                    strSQL = strSQL & "'" & Format(CustomerDT.Rows(dt)("DateofPurchase"), "dd MMM yyyy") & "'," & vbNewLine
+                    strSQL = strSQL & "'" & Format(CustomerDT.Rows(i)("DateofPurchase"), "dd MMM yyyy") & "'," & vbNewLine
                 End If
 
                 strSQL = strSQL & "0, 0, '' " & vbNewLine
@@ -113,25 +113,25 @@ Public Class frmDataMigration
                 CustomerID = SQL_ExecuteScalar(strSQL)
 
                 'Response history
-                strSQL = "INSERT INTO Trx_ResponseHistoryTbl VALUES (" & CustomerID & ", 6, '" & CustomerDT.Rows(dt)("AppointmentRemark").ToString.Replace("'", "''") & "', 'A', " & vbNewLine
+                strSQL = "INSERT INTO Trx_ResponseHistoryTbl VALUES (" & CustomerID & ", 6, '" & CustomerDT.Rows(i)("AppointmentRemark").ToString.Replace("'", "''") & "', 'A', " & vbNewLine
 
                 ' The INSERT has no column list, so it depends on the column order of
                 ' Trx_ResponseHistoryTbl. Every customer gets one history row, even without an
                 ' appointment.
-                If IsDBNull(CustomerDT.Rows(dt)("AppointmentDate")) Then
+                If IsDBNull(CustomerDT.Rows(i)("AppointmentDate")) Then
                     ' A missing or pre-1900 appointment is stored as 2000/01/01 instead of null.
                     strSQL = strSQL & "0, '2000/01/01', 0, '2000/01/01')" & vbNewLine
-                ElseIf Year(CType(CustomerDT.Rows(dt)("AppointmentDate"), Date)) < 1900 Then
+                ElseIf Year(CType(CustomerDT.Rows(i)("AppointmentDate"), Date)) < 1900 Then
                     strSQL = strSQL & "0, '2000/01/01', 0, '2000/01/01')" & vbNewLine
                 Else
                     ' The same appointment date fills both date columns.
-                    strSQL = strSQL & "0, '" & Format(CustomerDT.Rows(dt)("AppointmentDate"), "dd MMM yyyy") & "', 0, '" & Format(CustomerDT.Rows(dt)("AppointmentDate"), "dd MMM yyyy") & "')" & vbNewLine
+                    strSQL = strSQL & "0, '" & Format(CustomerDT.Rows(i)("AppointmentDate"), "dd MMM yyyy") & "', 0, '" & Format(CustomerDT.Rows(i)("AppointmentDate"), "dd MMM yyyy") & "')" & vbNewLine
                 End If
 
                 Call SQL_ExecuteNonQuery(strSQL)
 
-                lblRecords.Text = dt + 1 & " of " & CustomerDT.Rows.Count
-                pbProcess.Value = (dt + 1)
+                lblRecords.Text = i + 1 & " of " & CustomerDT.Rows.Count
+                pbProcess.Value = (i + 1)
                 System.Windows.Forms.Application.DoEvents()
             Next
 
