@@ -100,7 +100,6 @@ Module mod_General
 
     Public Function SQL_ExecuteScalar(ByVal strQuery As String, ByVal ParamArray params() As SqlParameter) As Object
         Dim cmd As SqlCommand = Nothing
-        Dim objReturn As Object = Nothing
 
         Try
 
@@ -108,9 +107,7 @@ Module mod_General
             cnn.Open()
             cmd = New SqlCommand(strQuery, cnn)
             cmd.Parameters.AddRange(params)
-            objReturn = cmd.ExecuteScalar
-
-            Return objReturn
+            Return cmd.ExecuteScalar
 
         Catch ex As Exception
             Throw ex
@@ -348,15 +345,12 @@ Module mod_General
     ''' </summary>
     Public Function convertCurrencyToString(ByVal num As Decimal, Optional ByVal intCurr As Int32 = 0) As String
         Dim words As String
-        Dim da As SqlDataAdapter = Nothing
-        Dim obj(0) As Object
         Dim negative As Boolean = False
         Dim cents As Short
         Dim centsword As String
         Dim whole As String
         Dim dol As Decimal
         Dim wholeWord As String
-        Dim dt As New DataTable
 
         ' The sign is removed and reported only as the "(Negative)" prefix.
         If num < 0 Then
@@ -376,7 +370,7 @@ Module mod_General
         ' CShort rounds rather than truncates, so a fraction beyond two places is rounded: 0.678
         ' gives 67.8, stored as 68.
         cents = CShort(CDbl(num - dol) * 100)
-        centsword = Words_1_all(CDec(cents))
+        centsword = Words_1_all(cents)
 
         If Len(centsword) = 0 Then
             centsword = ""
@@ -431,8 +425,8 @@ Module mod_General
     Private Sub dgv_DataSourceChanged(ByVal dgv As Object, ByVal e As EventArgs)
         Dim i As Integer
         Dim dt As DataTable
-        Dim txc As DataGridViewColumn
-        Dim intAlignment As Object
+        Dim dgvColumn As DataGridViewColumn
+        Dim objAlignment As Object
 
         ' Unbinding also fires this event; with no source, the existing columns are kept.
         If dgv.DataSource Is Nothing Then Exit Sub
@@ -450,45 +444,45 @@ Module mod_General
 
             ' Any type code other than I, C or B gives a text column.
             If dt.Rows(i).Item("varColumnType") = "I" Then
-                txc = New DataGridViewImageColumn
+                dgvColumn = New DataGridViewImageColumn
 
             ElseIf dt.Rows(i).Item("varColumnType") = "C" Then
-                txc = New DataGridViewCheckBoxColumn
+                dgvColumn = New DataGridViewCheckBoxColumn
 
             ElseIf dt.Rows(i).Item("varColumnType") = "B" Then
 
-                txc = New DataGridViewButtonColumn
-                CType(txc, DataGridViewButtonColumn).UseColumnTextForButtonValue = True
+                dgvColumn = New DataGridViewButtonColumn
+                CType(dgvColumn, DataGridViewButtonColumn).UseColumnTextForButtonValue = True
                 ' For button columns, varFormat supplies the caption and is also applied as the
                 ' cell format below.
-                CType(txc, DataGridViewButtonColumn).Text = CStr(dt.Rows(i).Item("varFormat"))
+                CType(dgvColumn, DataGridViewButtonColumn).Text = CStr(dt.Rows(i).Item("varFormat"))
             Else
-                txc = New DataGridViewTextBoxColumn
+                dgvColumn = New DataGridViewTextBoxColumn
 
             End If
 
-            txc.Width = CInt(dt.Rows(i).Item("intWidth"))
+            dgvColumn.Width = CInt(dt.Rows(i).Item("intWidth"))
 
-            txc.DefaultCellStyle.NullValue = dt.Rows(i).Item("varNullValue")
+            dgvColumn.DefaultCellStyle.NullValue = dt.Rows(i).Item("varNullValue")
 
-            intAlignment = dt.Rows(i).Item("varAlignment")
+            objAlignment = dt.Rows(i).Item("varAlignment")
             ' Alignment codes other than L, R and M leave the default alignment.
-            If intAlignment = "L" Then
-                txc.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
-            ElseIf intAlignment = "R" Then
-                txc.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            ElseIf intAlignment = "M" Then
-                txc.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            If objAlignment = "L" Then
+                dgvColumn.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+            ElseIf objAlignment = "R" Then
+                dgvColumn.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            ElseIf objAlignment = "M" Then
+                dgvColumn.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             End If
 
-            txc.HeaderText = CStr(dt.Rows(i).Item("varHeaderName"))
-            txc.Name = CStr(dt.Rows(i).Item("varName"))
-            txc.DataPropertyName = CStr(dt.Rows(i).Item("varName"))
-            txc.ReadOnly = dt.Rows(i).Item("varReadOnly") = "Y"
+            dgvColumn.HeaderText = CStr(dt.Rows(i).Item("varHeaderName"))
+            dgvColumn.Name = CStr(dt.Rows(i).Item("varName"))
+            dgvColumn.DataPropertyName = CStr(dt.Rows(i).Item("varName"))
+            dgvColumn.ReadOnly = dt.Rows(i).Item("varReadOnly") = "Y"
 
-            txc.DefaultCellStyle.Format = CStr(dt.Rows(i).Item("varFormat"))
+            dgvColumn.DefaultCellStyle.Format = CStr(dt.Rows(i).Item("varFormat"))
 
-            dgv.Columns.Add(txc)
+            dgv.Columns.Add(dgvColumn)
 
         Next
 
@@ -510,7 +504,7 @@ Module mod_General
 
         Dim dt As DataTable
         Dim j As Integer
-        Dim dtColName As DataColumn
+        Dim dtColumn As DataColumn
         Dim strDisplayName As String
         Dim i As Integer
         Dim strQuery(8) As String
@@ -522,13 +516,13 @@ Module mod_General
         'Detect new column & auto insert
         For i = 0 To CType(dgv.DataSource, DataTable).Columns.Count - 1
 
-            dtColName = CType(dgv.DataSource, DataTable).Columns(i)
+            dtColumn = CType(dgv.DataSource, DataTable).Columns(i)
 
             ' Only columns without a SysDGV row for this code are inserted; existing rows,
             ' including manual edits to them, are left alone.
-            If dt.Select("varName='" & dtColName.ColumnName.Replace("'", "''") & "'").Length = 0 Then
+            If dt.Select("varName='" & dtColumn.ColumnName.Replace("'", "''") & "'").Length = 0 Then
 
-                strDisplayName = dtColName.ColumnName
+                strDisplayName = dtColumn.ColumnName
 
                 ' Case-sensitive prefix strip for the header text: "intQty" becomes "Qty" and
                 ' "charStatus" becomes "Status". Any name that merely begins with these letters
@@ -547,16 +541,16 @@ Module mod_General
 
                 ' StartsWith means longer names such as "intIDCustomer" also count as audit
                 ' columns.
-                If dtColName.ColumnName.StartsWith("varStatus") Or
-                    dtColName.ColumnName.StartsWith("intID") Or
-                    dtColName.ColumnName.StartsWith("intAddedBy") Or
-                    dtColName.ColumnName.StartsWith("intLastModifiedBy") Or
-                    dtColName.ColumnName.StartsWith("dtDateAdded") Or
-                    dtColName.ColumnName.StartsWith("dtDateLastModified") Or
-                    dtColName.ColumnName.StartsWith("intCreatedBy") Or
-                    dtColName.ColumnName.StartsWith("dtCreatedDate") Or
-                    dtColName.ColumnName.StartsWith("intModifyBy") Or
-                    dtColName.ColumnName.StartsWith("dtModifyDate") Then
+                If dtColumn.ColumnName.StartsWith("varStatus") Or
+                    dtColumn.ColumnName.StartsWith("intID") Or
+                    dtColumn.ColumnName.StartsWith("intAddedBy") Or
+                    dtColumn.ColumnName.StartsWith("intLastModifiedBy") Or
+                    dtColumn.ColumnName.StartsWith("dtDateAdded") Or
+                    dtColumn.ColumnName.StartsWith("dtDateLastModified") Or
+                    dtColumn.ColumnName.StartsWith("intCreatedBy") Or
+                    dtColumn.ColumnName.StartsWith("dtCreatedDate") Or
+                    dtColumn.ColumnName.StartsWith("intModifyBy") Or
+                    dtColumn.ColumnName.StartsWith("dtModifyDate") Then
 
                     ' The VALUES list is positional, with 13 items, so it depends on the column
                     ' order of SysDGV. This branch differs from the String branch only in the
@@ -564,7 +558,7 @@ Module mod_General
                     strQuery(0) = "Insert into SysDGV values('"
                     strQuery(1) = strCode.Replace("'", "''")
                     strQuery(2) = "','"
-                    strQuery(3) = dtColName.ColumnName.Replace("'", "''")
+                    strQuery(3) = dtColumn.ColumnName.Replace("'", "''")
                     strQuery(4) = "','"
                     strQuery(5) = strDisplayName.Replace("'", "''")
                     strQuery(6) = "',100,'L','V','T','Y','',"
@@ -575,12 +569,12 @@ Module mod_General
 
                     SQL_ExecuteNonQuery(String.Concat(strQuery))
 
-                ElseIf dtColName.DataType Is GetType(String) Then
+                ElseIf dtColumn.DataType Is GetType(String) Then
 
                     strQuery(0) = "Insert into SysDGV values('"
                     strQuery(1) = strCode.Replace("'", "''")
                     strQuery(2) = "','"
-                    strQuery(3) = dtColName.ColumnName.Replace("'", "''")
+                    strQuery(3) = dtColumn.ColumnName.Replace("'", "''")
                     strQuery(4) = "','"
                     strQuery(5) = strDisplayName.Replace("'", "''")
                     strQuery(6) = "',100,'L','V','T','Y','',"
@@ -589,12 +583,12 @@ Module mod_General
 
                     SQL_ExecuteNonQuery(String.Concat(strQuery))
 
-                ElseIf dtColName.DataType Is GetType(Int32) Or dtColName.DataType Is GetType(Int16) Or dtColName.DataType Is GetType(Int32) Or dtColName.DataType Is GetType(Int64) Then
+                ElseIf dtColumn.DataType Is GetType(Int32) Or dtColumn.DataType Is GetType(Int16) Or dtColumn.DataType Is GetType(Int64) Then
 
                     strQuery(0) = "Insert into SysDGV values('"
                     strQuery(1) = strCode.Replace("'", "''")
                     strQuery(2) = "','"
-                    strQuery(3) = dtColName.ColumnName.Replace("'", "''")
+                    strQuery(3) = dtColumn.ColumnName.Replace("'", "''")
                     strQuery(4) = "','"
                     strQuery(5) = strDisplayName.Replace("'", "''")
                     strQuery(6) = "',50,'R','I','T','Y','',"
@@ -603,12 +597,12 @@ Module mod_General
 
                     SQL_ExecuteNonQuery(String.Concat(strQuery))
 
-                ElseIf dtColName.DataType Is GetType(Decimal) Then
+                ElseIf dtColumn.DataType Is GetType(Decimal) Then
 
                     strQuery(0) = "Insert into SysDGV values('"
                     strQuery(1) = strCode.Replace("'", "''")
                     strQuery(2) = "','"
-                    strQuery(3) = dtColName.ColumnName.Replace("'", "''")
+                    strQuery(3) = dtColumn.ColumnName.Replace("'", "''")
                     strQuery(4) = "','"
                     strQuery(5) = strDisplayName.Replace("'", "''")
                     strQuery(6) = "',50,'R','D','T','Y','',"
@@ -622,7 +616,7 @@ Module mod_General
                     strQuery(0) = "Insert into SysDGV values('"
                     strQuery(1) = strCode.Replace("'", "''")
                     strQuery(2) = "','"
-                    strQuery(3) = dtColName.ColumnName.Replace("'", "''")
+                    strQuery(3) = dtColumn.ColumnName.Replace("'", "''")
                     strQuery(4) = "','"
                     strQuery(5) = strDisplayName.Replace("'", "''")
                     strQuery(6) = "',80,'L','U','T','Y','',"
