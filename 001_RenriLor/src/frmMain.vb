@@ -167,20 +167,20 @@ Public Class frmMain
     ''' </summary>
     Private Sub Sub_LoadConnectionInfo()
 
-        Dim mtblRecord As DataSet
-        mtblRecord = New DataSet
+        Dim ds As DataSet
+        ds = New DataSet
 
         Try
 
             If System.IO.File.Exists(Application.StartupPath & "\AppSettings.xml") = True Then
-                mtblRecord.ReadXml(Application.StartupPath & "\AppSettings.xml")
+                ds.ReadXml(Application.StartupPath & "\AppSettings.xml")
 
-                If mtblRecord.Tables.Count > 0 Then
-                    If mtblRecord.Tables(0).Rows.Count > 0 Then
-                        gv_strServer = mtblRecord.Tables(0).Rows(0).Item("SERVER")
-                        gv_strDatabase = mtblRecord.Tables(0).Rows(0).Item("DATABASE")
-                        gv_strSQLUserID = mtblRecord.Tables(0).Rows(0).Item("USERID")
-                        gv_strSQLPassword = mtblRecord.Tables(0).Rows(0).Item("PWD")
+                If ds.Tables.Count > 0 Then
+                    If ds.Tables(0).Rows.Count > 0 Then
+                        gv_strServer = ds.Tables(0).Rows(0).Item("SERVER")
+                        gv_strDatabase = ds.Tables(0).Rows(0).Item("DATABASE")
+                        gv_strSQLUserID = ds.Tables(0).Rows(0).Item("USERID")
+                        gv_strSQLPassword = ds.Tables(0).Rows(0).Item("PWD")
                     End If
                 End If
             Else
@@ -198,7 +198,7 @@ Public Class frmMain
             ' settings.
             MsgBox(ex.Message)
         Finally
-            mtblRecord = Nothing
+            ds = Nothing
         End Try
 
     End Sub
