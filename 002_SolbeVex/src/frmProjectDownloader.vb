@@ -38,7 +38,6 @@ Public Class frmProjectDownloader
         Dim DS_ToSave As New DataSet
         Dim dt_have As New DataTable
         Dim drow As DataRow = Nothing
-        Dim drow_1 As DataRow = Nothing
         Dim drow_found() As DataRow = Nothing
         Try
             'Load data files
@@ -113,10 +112,10 @@ Public Class frmProjectDownloader
                     Dim FileContents() As Byte = DT.Rows(x)("varbFile")
                     File.WriteAllBytes(strPrj_Folder & DT.Rows(x)("varFullFileName"), FileContents)
 
-                    drow_1 = dt_have.NewRow
-                    drow_1("varFullFileName") = DT.Rows(x)("varFullFileName")
-                    drow_1("dtFileDate") = Now
-                    dt_have.Rows.Add(drow_1)
+                    drow = dt_have.NewRow
+                    drow("varFullFileName") = DT.Rows(x)("varFullFileName")
+                    drow("dtFileDate") = Now
+                    dt_have.Rows.Add(drow)
                 End If
             Next
 
